@@ -1,0 +1,186 @@
+Imports System.IO
+Imports System.Text.RegularExpressions
+
+' One test a job of shared/JOBS.md, run inside stubs/serial-device with TZ=Pacific/Auckland.
+Public Class JobTests
+    ReadOnly Offsets As Integer() = {1, 6, 3, 2, 4, 5}
+
+    Function Shift(utc As Date) As Date
+        Return utc.AddYears(Offsets(0)).AddMonths(Offsets(1)).AddDays(Offsets(2)).AddHours(Offsets(3)).AddMinutes(Offsets(4)).AddSeconds(Offsets(5))
+    End Function
+
+    Shared Sub AssertDstShown(inDst As Boolean, dstLabel As Label, weekdayLabel As Label)
+        Assert.Equal(inDst.ToString, dstLabel.Text)
+        Dim colour = If(inDst, Color.Red, Color.Black)
+        Assert.Equal(colour, dstLabel.ForeColor)
+        Assert.Equal(colour, weekdayLabel.ForeColor)
+    End Sub
+
+    <Fact>
+    Public Sub J1_StartOpensTheWindowAndSendsSentences()
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "bin", "Debug", "net48", "WindowsApplication1.exe")
+        Dim from = LogLength()
+        Using program = Process.Start("mono", """" & exe & """")
+            Try
+                Assert.True(PumpUntil(Function() ReadLog(from).Contains("$GPRMC,")))
+                Assert.False(program.HasExited)
+            Finally
+                program.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J2_ClocksShowUtcLocalAndDst()
+        Using form = ShowForm()
+            Dim before = Date.Now
+            WaitForUiTick(form)
+            Dim after = Date.Now
+            AssertShows(form.l_UTCdate, form.l_UTCtime, form.l_UTC_weekdays, before.ToUniversalTime, after.ToUniversalTime)
+            AssertShows(form.l_NZSTdate, form.l_NZSTtime, form.l_Local_weekdays, before, after)
+            Assert.Equal("12:00:00", form.l_TZ_Offset.Text)
+            Dim inDst = TimeZoneInfo.Local.GetUtcOffset(after) <> TimeSpan.FromHours(12)
+            AssertDstShown(inDst, form.l_InDST, form.l_Local_weekdays)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J3_OffsetsShiftMyUtcAndMyLocal()
+        Using form = ShowForm(Offsets)
+            Dim before = Date.UtcNow
+            WaitForUiTick(form)
+            Dim after = Date.UtcNow
+            Assert.Equal(Offsets.Select(Function(o) o.ToString), {form.l_year.Text, form.l_month.Text, form.l_day.Text, form.l_hour.Text, form.l_minute.Text, form.l_second.Text})
+            AssertShows(form.l_MyUTC_Date, form.l_MyUTC_time, form.l_MyUTC_weekdays, Shift(before), Shift(after))
+            AssertShows(form.l_MyLocal_date, form.l_MyLocal_time, form.l_MyLocal_weekdays, Shift(before).AddHours(12), Shift(after).AddHours(12))
+            Dim myLocal = Date.ParseExact(form.l_MyLocal_date.Text & " " & form.l_MyLocal_time.Text, "yy-MM-dd HH:mm:ss", Nothing)
+            AssertDstShown(TimeZoneInfo.Local.IsDaylightSavingTime(myLocal), form.l_MyLocal_InDST, form.l_MyLocal_weekdays)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J4_ResetAndEscBringTheOffsetsBackToZero()
+        Using form = ShowForm(Offsets)
+            form.Button_reset.PerformClick()
+            Assert.All(Bars(form), Sub(bar) Assert.Equal(0, bar.Value))
+            For Each bar In Bars(form)
+                bar.Value = 3
+            Next
+            ' Esc, as the form's dialog-key handling takes it.
+            GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {Keys.Escape})
+            Assert.All(Bars(form), Sub(bar) Assert.Equal(0, bar.Value))
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J5_OffsetsAreSavedOnExitAndRestoredAtTheNextStart()
+        Dim settings = WindowsApplication1.My.MySettings.Default
+        Dim app = WindowsApplication1.My.MyProject.Application
+        Dim boundSetting As Integer
+        Dim moveAndClose As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler moveAndClose.Tick, Sub()
+                                          moveAndClose.Stop()
+                                          Dim form = WindowsApplication1.My.MyProject.Forms.Form1
+                                          form.o_hour.Value = 7
+                                          boundSetting = settings.o_hour
+                                          form.Close()
+                                      End Sub
+        Try
+            app.Run(New String() {})
+            Assert.Equal(7, boundSetting)
+            settings.Reload()
+            Using form = New Form1
+                form.Show()
+                Assert.Equal(7, form.o_hour.Value)
+            End Using
+        Finally
+            settings.Reset()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J6_NzDstDatesFollowMyLocalYear()
+        Using form = ShowForm()
+            Dim thisYear = CInt(form.l_MyLocal_date.Text.Substring(0, 2))
+            ' 2024 is a leap year; 2023 and 2025 stand around it.
+            For Each target In {2023, 2024, 2025}
+                form.o_year.Value = target - 2000 - thisYear
+                WaitForUiTick(form)
+                Assert.StartsWith((target - 2000).ToString, form.l_MyLocal_date.Text)
+                Dim startDay = New Date(target, 9, 30)
+                Do Until startDay.DayOfWeek = DayOfWeek.Sunday
+                    startDay = startDay.AddDays(-1)
+                Loop
+                Dim endDay = New Date(target, 4, 1)
+                Do Until endDay.DayOfWeek = DayOfWeek.Sunday
+                    endDay = endDay.AddDays(1)
+                Loop
+                Assert.Equal("NZ DST Start @ 02:00:" & target & ": Last Sunday in September is " & startDay.Day, form.l_DST_start.Text)
+                Assert.Equal("NZ DST End @ 03:00:" & target & ": 1st Sunday in April is " & endDay.Day, form.l_DST_end.Text)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J7_PortIsListedOpenedAndReopenedWhenChosen()
+        Using form = ShowForm()
+            ' While no port is open, the send timer lists the ports and opens the last.
+            Assert.True(PumpUntil(Function() form.SerialPort1.IsOpen))
+            Assert.Equal({"/dev/ttyS0"}, form.ComboBox_ComPort_Name.Items.Cast(Of String))
+            Assert.Equal("/dev/ttyS0", form.ComboBox_ComPort_Name.SelectedItem)
+            With form.SerialPort1
+                Assert.Equal({"/dev/ttyS0", "4800", "8", "None", "One", "None", "True"}, {.PortName, .BaudRate.ToString, .DataBits.ToString, .Parity.ToString, .StopBits.ToString, .Handshake.ToString, .DtrEnable.ToString})
+            End With
+            form.SerialPort1.Close()
+            Choose(form.ComboBox_ComPort_Name, "/dev/ttyS0")
+            Assert.True(form.SerialPort1.IsOpen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J8_ChosenBaudRateReopensThePortAtThatRate()
+        Using form = ShowForm()
+            Assert.True(PumpUntil(Function() form.SerialPort1.IsOpen))
+            Choose(form.ComboBox_BaudRate, "9600")
+            Assert.True(form.SerialPort1.IsOpen)
+            Assert.Contains("speed 9600 baud", Stty())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J9_SentenceAtMyUtcOrMyLocalReachesTheDevice()
+        Using form = ShowForm(Offsets)
+            ' The first send tick finds no port open and says so; it opens the port for the next.
+            Assert.True(PumpUntil(Function() form.l_NMEA.Text <> "NMEA String"))
+            Assert.Equal("COM Port Not Open", form.l_NMEA.Text)
+            For Each choice In {"My UTC", "My Local"}
+                form.ComboBox_NMEA.SelectedItem = choice
+                Dim hours = If(choice = "My UTC", 0, 12)
+                Dim from = LogLength()
+                Dim before = Shift(Date.UtcNow).AddHours(hours).AddSeconds(-1)
+                Assert.True(PumpUntil(Function() ReadLog(from).Contains(vbLf)))
+                Dim after = Shift(Date.UtcNow).AddHours(hours)
+                Dim sentence = ReadLog(from)
+                Assert.Equal(form.l_NMEA.Text & vbCr & vbLf, sentence)
+                Dim fields = Regex.Match(sentence, "^\$GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A\*55\r\n$")
+                Assert.True(fields.Success, sentence)
+                Dim sent = Date.ParseExact(fields.Groups(2).Value & fields.Groups(1).Value, "ddMMyyHHmmss", Nothing)
+                Assert.InRange(sent, before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond)), after)
+            Next
+        End Using
+    End Sub
+
+    ' A choice in a list as a person makes it: the selection, then SelectionChangeCommitted.
+    Shared Sub Choose(list As ComboBox, item As String)
+        list.SelectedItem = item
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+    End Sub
+
+    Shared Function Stty() As String
+        Dim info As New ProcessStartInfo("stty", "-F /dev/ttyS0") With {.RedirectStandardOutput = True, .UseShellExecute = False}
+        Using command = Process.Start(info)
+            Return command.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+End Class
