@@ -25,7 +25,7 @@ Public Class JobTests
                 Assert.True(PumpUntil(Function() ReadLog(from).Contains("$GPRMC,")))
                 Assert.False(program.HasExited)
             Finally
-                program.Kill()
+                If Not program.HasExited Then program.Kill()
             End Try
         End Using
     End Sub
@@ -166,7 +166,7 @@ Public Class JobTests
                 Dim fields = Regex.Match(sentence, "^\$GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A\*55\r\n$")
                 Assert.True(fields.Success, sentence)
                 Dim sent = Date.ParseExact(fields.Groups(2).Value & fields.Groups(1).Value, "ddMMyyHHmmss", Nothing)
-                Assert.InRange(sent, before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond)), after)
+                AssertWithin(sent, before, after)
             Next
         End Using
     End Sub

@@ -42,8 +42,13 @@ Module Ui
     ' The labels show the moment at the tick, which fell between before and after.
     Sub AssertShows(dateLabel As Label, timeLabel As Label, weekdayLabel As Label, before As Date, after As Date)
         Dim shown = Date.ParseExact(dateLabel.Text & " " & timeLabel.Text, "yy-MM-dd HH:mm:ss", Nothing)
-        Assert.InRange(shown, before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond)), after)
+        AssertWithin(shown, before, after)
         Assert.Equal(Weekdays(shown), weekdayLabel.Text)
+    End Sub
+
+    ' A time shown to the second, taken between before and after.
+    Sub AssertWithin(shown As Date, before As Date, after As Date)
+        Assert.InRange(shown, before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond)), after)
     End Sub
 
     Function ReadLog(Optional from As Long = 0) As String
