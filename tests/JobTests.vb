@@ -52,8 +52,7 @@ Public Class JobTests
             Dim after = Date.UtcNow
             Assert.Equal(Offsets.Select(Function(o) o.ToString), {form.l_year.Text, form.l_month.Text, form.l_day.Text, form.l_hour.Text, form.l_minute.Text, form.l_second.Text})
             AssertShows(form.l_MyUTC_Date, form.l_MyUTC_time, form.l_MyUTC_weekdays, Shift(before), Shift(after))
-            AssertShows(form.l_MyLocal_date, form.l_MyLocal_time, form.l_MyLocal_weekdays, Shift(before).AddHours(12), Shift(after).AddHours(12))
-            Dim myLocal = Date.ParseExact(form.l_MyLocal_date.Text & " " & form.l_MyLocal_time.Text, "yy-MM-dd HH:mm:ss", Nothing)
+            Dim myLocal = AssertShows(form.l_MyLocal_date, form.l_MyLocal_time, form.l_MyLocal_weekdays, Shift(before).AddHours(12), Shift(after).AddHours(12))
             AssertDstShown(TimeZoneInfo.Local.IsDaylightSavingTime(myLocal), form.l_MyLocal_InDST, form.l_MyLocal_weekdays)
         End Using
     End Sub

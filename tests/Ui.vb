@@ -39,19 +39,20 @@ Module Ui
         Return d.ToString("dddd") & " #" & gone & " out of " & (gone + (Date.DaysInMonth(d.Year, d.Month) - d.Day) \ 7)
     End Function
 
-    ' The labels show the moment at the tick, which fell between before and after.
-    Sub AssertShows(dateLabel As Label, timeLabel As Label, weekdayLabel As Label, before As Date, after As Date)
+    ' The labels show the moment at the tick, which fell between before and after; returns it.
+    Function AssertShows(dateLabel As Label, timeLabel As Label, weekdayLabel As Label, before As Date, after As Date) As Date
         Dim shown = Date.ParseExact(dateLabel.Text & " " & timeLabel.Text, "yy-MM-dd HH:mm:ss", Nothing)
         AssertWithin(shown, before, after)
         Assert.Equal(Weekdays(shown), weekdayLabel.Text)
-    End Sub
+        Return shown
+    End Function
 
     ' A time shown to the second, taken between before and after.
     Sub AssertWithin(shown As Date, before As Date, after As Date)
         Assert.InRange(shown, before.AddTicks(-(before.Ticks Mod TimeSpan.TicksPerSecond)), after)
     End Sub
 
-    Function ReadLog(Optional from As Long = 0) As String
+    Function ReadLog(from As Long) As String
         Using log As New FileStream(Environment.GetEnvironmentVariable("SERIAL_DEVICE_LOG"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             log.Seek(from, SeekOrigin.Begin)
             Return New StreamReader(log).ReadToEnd()
