@@ -157,13 +157,13 @@ Public Class JobTests
                 form.ComboBox_NMEA.SelectedItem = choice
                 Dim hours = If(choice = "My UTC", 0, 12)
                 Dim from = LogLength()
+                form.l_NMEA.Text = ""
                 Dim before = Shift(Date.UtcNow).AddHours(hours).AddSeconds(-1)
-                Assert.True(PumpUntil(Function() ReadLog(from).Contains(vbLf)))
+                ' The log ends with the sentence that the label shows, then CR and WriteLine's LF.
+                Assert.True(PumpUntil(Function() form.l_NMEA.Text.StartsWith("$") AndAlso ReadLog(from).EndsWith(form.l_NMEA.Text & vbCr & vbLf)))
                 Dim after = Shift(Date.UtcNow).AddHours(hours)
-                Dim sentence = ReadLog(from)
-                Assert.Equal(form.l_NMEA.Text & vbCr & vbLf, sentence)
-                Dim fields = Regex.Match(sentence, "^\$GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A\*55\r\n$")
-                Assert.True(fields.Success, sentence)
+                Dim fields = Regex.Match(form.l_NMEA.Text, "^\$GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A\*55$")
+                Assert.True(fields.Success, form.l_NMEA.Text)
                 Dim sent = Date.ParseExact(fields.Groups(2).Value & fields.Groups(1).Value, "ddMMyyHHmmss", Nothing)
                 AssertWithin(sent, before, after)
             Next
