@@ -163,11 +163,24 @@ Public Class Form1
             GPRMC_string = GPRMC_string & "A,3938.4040,S,17649.9308,E,1.11,222.22,"
             GPRMC_string = GPRMC_string & my_sim_utc.ToString("dd")
             GPRMC_string = GPRMC_string & my_sim_utc.ToString("MM")
-            GPRMC_string = GPRMC_string & my_sim_utc.ToString("yy") & ",,,A*55"
+            GPRMC_string = GPRMC_string & my_sim_utc.ToString("yy") & ",,,A"
+            ' The checksum is the XOR of every character between "$" and "*", as two hex digits.
+            Dim checksum As Integer = 0
+            For Each c As Char In GPRMC_string.Substring(1)
+                checksum = checksum Xor AscW(c)
+            Next
+            GPRMC_string = GPRMC_string & "*" & checksum.ToString("X2")
 
 
             'string must end in "\r" carriage return else the cheapo GPS receiver will not "action" the string
-            SerialPort1.WriteLine(GPRMC_string & vbCr)
+            Try
+                SerialPort1.WriteLine(GPRMC_string & vbCr)
+            Catch ex As Exception
+                ' A failed write (device unplugged, write timeout) shows its error and reopens the
+                ' port; if that fails, the port stays closed and the next tick rescans and retries.
+                GPRMC_string = ex.Message
+                OpenComPort()
+            End Try
         Else
             ' While the port is closed, it rescans and retries once a second, and picks the last
             ' port listed.

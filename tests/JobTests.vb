@@ -162,11 +162,21 @@ Public Class JobTests
                 ' The log ends with the sentence that the label shows, then CR and WriteLine's LF.
                 Assert.True(PumpUntil(Function() form.l_NMEA.Text.StartsWith("$") AndAlso ReadLog(from).EndsWith(form.l_NMEA.Text & vbCr & vbLf)))
                 Dim after = Shift(Date.UtcNow).AddHours(hours)
-                Dim fields = Regex.Match(form.l_NMEA.Text, "^\$GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A\*55$")
+                Dim fields = Regex.Match(form.l_NMEA.Text, "^\$(GPRMC,(\d{6})\.000,A,3938\.4040,S,17649\.9308,E,1\.11,222\.22,(\d{6}),,,A)\*([0-9A-F]{2})$")
                 Assert.True(fields.Success, form.l_NMEA.Text)
-                Dim sent = Date.ParseExact(fields.Groups(2).Value & fields.Groups(1).Value, "ddMMyyHHmmss", Nothing)
+                ' The checksum: the XOR of the characters between "$" and "*".
+                Assert.Equal(fields.Groups(1).Value.Aggregate(0, Function(sum, c) sum Xor AscW(c)).ToString("X2"), fields.Groups(4).Value)
+                Dim sent = Date.ParseExact(fields.Groups(3).Value & fields.Groups(2).Value, "ddMMyyHHmmss", Nothing)
                 AssertWithin(sent, before, after)
             Next
+            ' A pulled device: the port's stream is gone while the port still counts as open. The
+            ' failed write shows its error, and the reopened port takes the next sentence.
+            form.SerialPort1.BaseStream.Close()
+            form.l_NMEA.Text = ""
+            Assert.True(PumpUntil(Function() form.l_NMEA.Text <> ""))
+            Assert.False(form.l_NMEA.Text.StartsWith("$"), form.l_NMEA.Text)
+            Dim again = LogLength()
+            Assert.True(PumpUntil(Function() ReadLog(again).Contains("$GPRMC,")))
         End Using
     End Sub
 
