@@ -213,7 +213,6 @@ Public Class Form1
     ''' </summary>
     Public Function GetWeekdays(ByVal TheDate As DateTime)
 
-        Dim week_days As String = "GetWeekDays"
         Dim SelectedMonth As Integer = CInt(TheDate.ToString("MM"))
         Dim YearNumber As Integer = CInt(TheDate.ToString("yyyy"))
         Dim StartDate As New DateTime(YearNumber, SelectedMonth, 1)
@@ -237,8 +236,7 @@ Public Class Form1
             StartDate = StartDate.AddDays(1)
         End While
 
-        week_days = TheDate.ToString("ddddddddd") & " #" & WeekdaysGone & " out of " & WeekdaysCount
-        Return week_days
+        Return TheDate.ToString("dddd") & " #" & WeekdaysGone & " out of " & WeekdaysCount
     End Function
 
     Private Sub Button_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_reset.Click
