@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Text.RegularExpressions
 
-' One test a job of shared/JOBS.md, run inside stubs/serial-device with TZ=Pacific/Auckland.
+' One test a job of the program, run inside stubs/serial-device with TZ=Pacific/Auckland.
 Public Class JobTests
     ReadOnly Offsets As Integer() = {1, 6, 3, 2, 4, 5}
 
@@ -17,7 +17,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J1_StartOpensTheWindowAndSendsSentences()
+    Public Sub StartOpensTheWindowAndSendsSentences()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "bin", "Debug", "net48", "WindowsApplication1.exe")
         Dim from = LogLength()
         Using program = Process.Start("mono", """" & exe & """")
@@ -31,7 +31,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J2_ClocksShowUtcLocalAndDst()
+    Public Sub ClocksShowUtcLocalAndDst()
         Using form = ShowForm()
             Dim before = Date.Now
             WaitForUiTick(form)
@@ -45,7 +45,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J3_OffsetsShiftMyUtcAndMyLocal()
+    Public Sub OffsetsShiftMyUtcAndMyLocal()
         Using form = ShowForm(Offsets)
             Dim before = Date.UtcNow
             WaitForUiTick(form)
@@ -58,7 +58,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J4_ResetAndEscBringTheOffsetsBackToZero()
+    Public Sub ResetAndEscBringTheOffsetsBackToZero()
         Using form = ShowForm(Offsets)
             form.Button_reset.PerformClick()
             Assert.All(Bars(form), Sub(bar) Assert.Equal(0, bar.Value))
@@ -73,7 +73,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J5_OffsetsAreSavedOnExitAndRestoredAtTheNextStart()
+    Public Sub OffsetsAreSavedOnExitAndRestoredAtTheNextStart()
         Dim settings = WindowsApplication1.My.MySettings.Default
         Dim app = WindowsApplication1.My.MyProject.Application
         Dim boundSetting As Integer
@@ -99,7 +99,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J6_NzDstDatesFollowMyLocalYear()
+    Public Sub NzDstDatesFollowMyLocalYear()
         Using form = ShowForm()
             Dim thisYear = CInt(form.l_MyLocal_date.Text.Substring(0, 2))
             ' 2024 is a leap year; 2023 and 2025 stand around it.
@@ -122,7 +122,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J7_PortIsListedOpenedAndReopenedWhenChosen()
+    Public Sub PortIsListedOpenedAndReopenedWhenChosen()
         Using form = ShowForm()
             ' While no port is open, the send timer lists the ports and opens the last.
             Assert.True(PumpUntil(Function() form.SerialPort1.IsOpen))
@@ -138,7 +138,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J8_ChosenBaudRateReopensThePortAtThatRate()
+    Public Sub ChosenBaudRateReopensThePortAtThatRate()
         Using form = ShowForm()
             Assert.True(PumpUntil(Function() form.SerialPort1.IsOpen))
             Choose(form.ComboBox_BaudRate, "9600")
@@ -148,7 +148,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J9_SentenceAtMyUtcOrMyLocalReachesTheDevice()
+    Public Sub SentenceAtMyUtcOrMyLocalReachesTheDevice()
         Using form = ShowForm(Offsets)
             ' The first send tick finds no port open and says so; it opens the port for the next.
             Assert.True(PumpUntil(Function() form.l_NMEA.Text <> "NMEA String"))
